@@ -88,6 +88,7 @@ Public Class main
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
 
         If ji = 0 Then ji += 1
+        If ji < 10 And ji > 1 Then ji += 1
         If ji = 1 Then
             Me.lzuo.Visible = True
             Me.lshang.Visible = True
@@ -95,7 +96,6 @@ Public Class main
             Me.WebBrowser1.Visible = True
             ji += 1
         End If
-        If ji < 10 And ji > 1 Then ji += 1
         If ji = 10 Then
             ' Stopped first so no later tick re-enters this block.
             Me.Timer1.Enabled = False
