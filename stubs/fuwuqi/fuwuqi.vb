@@ -1,15 +1,16 @@
 ' Stand-in for the vendor's server, for running and testing on this machine only. Started as
-' "mono fuwuqi.exe PORT", it listens on http://127.0.0.1:PORT/, serves the files of the folder
-' wenjian beside it as they are (update.txt, the notice tixing.txt, the training module DLLs), and
+' "mono fuwuqi.exe PORT", it listens on http://*:PORT/ (any host name, so that a hosts line can
+' point the 香港 address at it), serves the files of the folder wenjian beside it as they are
+' (update.txt, the notice tixing.txt, the training module DLLs), and
 ' answers /denglu.aspx?yhm=&mm= from yonghu.txt beside it (a line per user: name,password,level)
 ' with the user's level, or with 403 and no level.
 Module fuwuqi
     Sub Main(ByVal args() As String)
         Dim mulu As String = AppDomain.CurrentDomain.BaseDirectory
         Dim jianting As New Net.HttpListener
-        jianting.Prefixes.Add("http://127.0.0.1:" & args(0) & "/")
+        jianting.Prefixes.Add("http://*:" & args(0) & "/")
         jianting.Start()
-        Console.WriteLine("fuwuqi: http://127.0.0.1:" & args(0) & "/")
+        Console.WriteLine("fuwuqi: http://*:" & args(0) & "/")
         Do
             Dim lianjie As Net.HttpListenerContext = jianting.GetContext()
             Dim lujing As String = lianjie.Request.Url.AbsolutePath.TrimStart("/"c)
