@@ -32,10 +32,11 @@ Public Class dengjiye
     Private Sub anniu_Click(ByVal sender As Object, ByVal e As EventArgs)
         Dim mk As String = sender.Name
         If File.Exists(Application.StartupPath & "\" & mk & ".dll") Then
-            Dim myAssembly As Reflection.Assembly = Reflection.Assembly.LoadFrom(mk & ".dll")
+            Dim myAssembly As Reflection.Assembly = Reflection.Assembly.LoadFrom(Application.StartupPath & "\" & mk & ".dll")
             Dim t As Type = myAssembly.GetType(mk & "." & mk, False)
             Dim mainForm As Form = TryCast(Activator.CreateInstance(t), Form)
             mainForm.ShowDialog()
+            mainForm.Dispose()
         Else
             MsgBox("未找到训练项目，请按照 我的训练 模式练习，会下载相应训练项目")
         End If

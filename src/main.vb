@@ -111,9 +111,9 @@ Public Class main
             Me.lbeijing.Visible = True
             Me.Label1.Visible = False
             Dim wr As Point
-            ' The form's Location is treated as a point inside WebBrowser2 and converted to screen
-            ' coordinates. zuob.txt is overwritten with it as "x,y".
-            wr = WebBrowser2.PointToScreen(WebBrowser2.FindForm.Location)
+            ' WebBrowser2's top-left corner in screen coordinates. zuob.txt is overwritten with it
+            ' as "x,y".
+            wr = WebBrowser2.PointToScreen(New Point(0, 0))
             xieru(Application.StartupPath & "/figures/zuob.txt", wr.X & "," & wr.Y)
             ' If the timer is ever enabled again, the intro sequence starts over from the first
             ' tick.
@@ -122,13 +122,14 @@ Public Class main
     End Sub
 
     Private Sub Lxiangm_MouseMove(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Lxiangm.MouseMove
-        Me.Lxiangm.Image = Image.FromFile(Application.StartupPath & "/image/xiangm.png")
+        If Me.Lxiangm.Image Is Nothing Then Me.Lxiangm.Image = Image.FromFile(Application.StartupPath & "/image/xiangm.png")
     End Sub
 
     Private Sub Lxiangm_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles Lxiangm.MouseLeave
         ' Keeps the highlight while this tab is the selected one. After any tab click, only one of
         ' xiangm, baob and fud is True.
         If Me.xiangm = False Then
+            If Me.Lxiangm.Image IsNot Nothing Then Me.Lxiangm.Image.Dispose()
             Me.Lxiangm.Image = Nothing
 
         End If
@@ -169,11 +170,12 @@ Public Class main
     End Sub
 
     Private Sub Lbaob_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Lbaob.MouseMove
-        Me.Lbaob.Image = Image.FromFile(Application.StartupPath & "/image/baob.png")
+        If Me.Lbaob.Image Is Nothing Then Me.Lbaob.Image = Image.FromFile(Application.StartupPath & "/image/baob.png")
     End Sub
 
     Private Sub Lbaob_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles Lbaob.MouseLeave
         If Me.baob = False Then
+            If Me.Lbaob.Image IsNot Nothing Then Me.Lbaob.Image.Dispose()
             Me.Lbaob.Image = Nothing
 
         End If
@@ -189,10 +191,9 @@ Public Class main
             If shuju = 1 Then
                 If System.IO.File.Exists(Application.StartupPath & "\yinqie.dll") = False Then
                     xieru(Application.StartupPath & "\figures\xiaz.txt", "yinqie.dll")
-                    ' LoadFrom resolves a bare file name against the process's current directory,
-                    ' so xiazaid.dll must be found there. The existence checks above look in
-                    ' Application.StartupPath instead.
-                    Dim dllLoad = System.Reflection.Assembly.LoadFrom("xiazaid.dll")
+                    ' LoadFrom is given the full path, so xiazaid.dll is found in the program's
+                    ' folder whatever the current directory.
+                    Dim dllLoad = System.Reflection.Assembly.LoadFrom(Application.StartupPath & "\xiazaid.dll")
                     Dim Tform As Type = dllLoad.GetType("xiazaid.xiazaid", False)
                     Dim Frm As Form = TryCast(Activator.CreateInstance(Tform), Form)
                     ' ShowDialog blocks until the helper form closes, so the level form below is
@@ -219,12 +220,12 @@ Public Class main
                 aaa.BringToFront()
             End If
             If shuju = 2 Then
-                ' The checks are joined with And, so the helper runs only when every listed
-                ' library is missing. If any one of them exists, no download starts.
-                If (System.IO.File.Exists(Application.StartupPath & "\tupianl.dll") = False And System.IO.File.Exists(Application.StartupPath & "\ciyl.dll") = False) Then
+                ' The checks are joined with Or, so the helper runs when any listed library is
+                ' missing.
+                If (System.IO.File.Exists(Application.StartupPath & "\tupianl.dll") = False Or System.IO.File.Exists(Application.StartupPath & "\ciyl.dll") = False) Then
                     ' Several names go on one line separated by "$", e.g. "tupianl.dll$ciyl.dll".
                     xieru(Application.StartupPath & "\figures\xiaz.txt", "tupianl.dll$ciyl.dll")
-                    Dim dllLoad = System.Reflection.Assembly.LoadFrom("xiazaid.dll")
+                    Dim dllLoad = System.Reflection.Assembly.LoadFrom(Application.StartupPath & "\xiazaid.dll")
                     Dim Tform As Type = dllLoad.GetType("xiazaid.xiazaid", False)
                     Dim Frm As Form = TryCast(Activator.CreateInstance(Tform), Form)
                     Frm.ShowDialog()
@@ -251,7 +252,7 @@ Public Class main
             If shuju = 3 Then
                 If (System.IO.File.Exists(Application.StartupPath & "\zyfs.dll") = False) Then
                     xieru(Application.StartupPath & "\figures\xiaz.txt", "zyfs.dll")
-                    Dim dllLoad = System.Reflection.Assembly.LoadFrom("xiazaid.dll")
+                    Dim dllLoad = System.Reflection.Assembly.LoadFrom(Application.StartupPath & "\xiazaid.dll")
                     Dim Tform As Type = dllLoad.GetType("xiazaid.xiazaid", False)
                     Dim Frm As Form = TryCast(Activator.CreateInstance(Tform), Form)
                     Frm.ShowDialog()
@@ -279,9 +280,9 @@ Public Class main
             If shuju = 4 Then
                 ' Levels 4 to 8 share these three libraries. Levels 9 and 10 swap the middle one,
                 ' 11 to 13 use xxjy.dll, and 14 to 17 need only hjsw.dll and xxjy.dll.
-                If (System.IO.File.Exists(Application.StartupPath & "\hjsw.dll") = False And System.IO.File.Exists(Application.StartupPath & "\youqi.dll") = False And System.IO.File.Exists(Application.StartupPath & "\xinx.dll") = False) Then
+                If (System.IO.File.Exists(Application.StartupPath & "\hjsw.dll") = False Or System.IO.File.Exists(Application.StartupPath & "\youqi.dll") = False Or System.IO.File.Exists(Application.StartupPath & "\xinx.dll") = False) Then
                     xieru(Application.StartupPath & "\figures\xiaz.txt", "hjsw.dll$youqi.dll$xinx.dll")
-                    Dim dllLoad = System.Reflection.Assembly.LoadFrom("xiazaid.dll")
+                    Dim dllLoad = System.Reflection.Assembly.LoadFrom(Application.StartupPath & "\xiazaid.dll")
                     Dim Tform As Type = dllLoad.GetType("xiazaid.xiazaid", False)
                     Dim Frm As Form = TryCast(Activator.CreateInstance(Tform), Form)
                     Frm.ShowDialog()
@@ -305,9 +306,9 @@ Public Class main
                 aaa.BringToFront()
             End If
             If shuju = 5 Then
-                If (System.IO.File.Exists(Application.StartupPath & "\hjsw.dll") = False And System.IO.File.Exists(Application.StartupPath & "\youqi.dll") = False And System.IO.File.Exists(Application.StartupPath & "\xinx.dll") = False) Then
+                If (System.IO.File.Exists(Application.StartupPath & "\hjsw.dll") = False Or System.IO.File.Exists(Application.StartupPath & "\youqi.dll") = False Or System.IO.File.Exists(Application.StartupPath & "\xinx.dll") = False) Then
                     xieru(Application.StartupPath & "\figures\xiaz.txt", "hjsw.dll$youqi.dll$xinx.dll")
-                    Dim dllLoad = System.Reflection.Assembly.LoadFrom("xiazaid.dll")
+                    Dim dllLoad = System.Reflection.Assembly.LoadFrom(Application.StartupPath & "\xiazaid.dll")
                     Dim Tform As Type = dllLoad.GetType("xiazaid.xiazaid", False)
                     Dim Frm As Form = TryCast(Activator.CreateInstance(Tform), Form)
                     Frm.ShowDialog()
@@ -333,9 +334,9 @@ Public Class main
 
             End If
             If shuju = 6 Then
-                If (System.IO.File.Exists(Application.StartupPath & "\hjsw.dll") = False And System.IO.File.Exists(Application.StartupPath & "\youqi.dll") = False And System.IO.File.Exists(Application.StartupPath & "\xinx.dll") = False) Then
+                If (System.IO.File.Exists(Application.StartupPath & "\hjsw.dll") = False Or System.IO.File.Exists(Application.StartupPath & "\youqi.dll") = False Or System.IO.File.Exists(Application.StartupPath & "\xinx.dll") = False) Then
                     xieru(Application.StartupPath & "\figures\xiaz.txt", "hjsw.dll$youqi.dll$xinx.dll")
-                    Dim dllLoad = System.Reflection.Assembly.LoadFrom("xiazaid.dll")
+                    Dim dllLoad = System.Reflection.Assembly.LoadFrom(Application.StartupPath & "\xiazaid.dll")
                     Dim Tform As Type = dllLoad.GetType("xiazaid.xiazaid", False)
                     Dim Frm As Form = TryCast(Activator.CreateInstance(Tform), Form)
                     Frm.ShowDialog()
@@ -360,9 +361,9 @@ Public Class main
 
             End If
             If shuju = 7 Then
-                If (System.IO.File.Exists(Application.StartupPath & "\hjsw.dll") = False And System.IO.File.Exists(Application.StartupPath & "\youqi.dll") = False And System.IO.File.Exists(Application.StartupPath & "\xinx.dll") = False) Then
+                If (System.IO.File.Exists(Application.StartupPath & "\hjsw.dll") = False Or System.IO.File.Exists(Application.StartupPath & "\youqi.dll") = False Or System.IO.File.Exists(Application.StartupPath & "\xinx.dll") = False) Then
                     xieru(Application.StartupPath & "\figures\xiaz.txt", "hjsw.dll$youqi.dll$xinx.dll")
-                    Dim dllLoad = System.Reflection.Assembly.LoadFrom("xiazaid.dll")
+                    Dim dllLoad = System.Reflection.Assembly.LoadFrom(Application.StartupPath & "\xiazaid.dll")
                     Dim Tform As Type = dllLoad.GetType("xiazaid.xiazaid", False)
                     Dim Frm As Form = TryCast(Activator.CreateInstance(Tform), Form)
                     Frm.ShowDialog()
@@ -388,9 +389,9 @@ Public Class main
             End If
 
             If shuju = 8 Then
-                If (System.IO.File.Exists(Application.StartupPath & "\hjsw.dll") = False And System.IO.File.Exists(Application.StartupPath & "\youqi.dll") = False And System.IO.File.Exists(Application.StartupPath & "\xinx.dll") = False) Then
+                If (System.IO.File.Exists(Application.StartupPath & "\hjsw.dll") = False Or System.IO.File.Exists(Application.StartupPath & "\youqi.dll") = False Or System.IO.File.Exists(Application.StartupPath & "\xinx.dll") = False) Then
                     xieru(Application.StartupPath & "\figures\xiaz.txt", "hjsw.dll$youqi.dll$xinx.dll")
-                    Dim dllLoad = System.Reflection.Assembly.LoadFrom("xiazaid.dll")
+                    Dim dllLoad = System.Reflection.Assembly.LoadFrom(Application.StartupPath & "\xiazaid.dll")
                     Dim Tform As Type = dllLoad.GetType("xiazaid.xiazaid", False)
                     Dim Frm As Form = TryCast(Activator.CreateInstance(Tform), Form)
                     Frm.ShowDialog()
@@ -417,9 +418,9 @@ Public Class main
             End If
 
             If shuju = 9 Then
-                If (System.IO.File.Exists(Application.StartupPath & "\hjsw.dll") = False And System.IO.File.Exists(Application.StartupPath & "\xxswd.dll") = False And System.IO.File.Exists(Application.StartupPath & "\xinx.dll") = False) Then
+                If (System.IO.File.Exists(Application.StartupPath & "\hjsw.dll") = False Or System.IO.File.Exists(Application.StartupPath & "\xxswd.dll") = False Or System.IO.File.Exists(Application.StartupPath & "\xinx.dll") = False) Then
                     xieru(Application.StartupPath & "\figures\xiaz.txt", "hjsw.dll$xxswd.dll$xinx.dll")
-                    Dim dllLoad = System.Reflection.Assembly.LoadFrom("xiazaid.dll")
+                    Dim dllLoad = System.Reflection.Assembly.LoadFrom(Application.StartupPath & "\xiazaid.dll")
                     Dim Tform As Type = dllLoad.GetType("xiazaid.xiazaid", False)
                     Dim Frm As Form = TryCast(Activator.CreateInstance(Tform), Form)
                     Frm.ShowDialog()
@@ -443,9 +444,9 @@ Public Class main
                 aaa.BringToFront()
             End If
             If shuju = 10 Then
-                If (System.IO.File.Exists(Application.StartupPath & "\hjsw.dll") = False And System.IO.File.Exists(Application.StartupPath & "\xxswz.dll") = False And System.IO.File.Exists(Application.StartupPath & "\xinx.dll") = False) Then
+                If (System.IO.File.Exists(Application.StartupPath & "\hjsw.dll") = False Or System.IO.File.Exists(Application.StartupPath & "\xxswz.dll") = False Or System.IO.File.Exists(Application.StartupPath & "\xinx.dll") = False) Then
                     xieru(Application.StartupPath & "\figures\xiaz.txt", "hjsw.dll$xxswz.dll$xinx.dll")
-                    Dim dllLoad = System.Reflection.Assembly.LoadFrom("xiazaid.dll")
+                    Dim dllLoad = System.Reflection.Assembly.LoadFrom(Application.StartupPath & "\xiazaid.dll")
                     Dim Tform As Type = dllLoad.GetType("xiazaid.xiazaid", False)
                     Dim Frm As Form = TryCast(Activator.CreateInstance(Tform), Form)
                     Frm.ShowDialog()
@@ -471,9 +472,9 @@ Public Class main
                 aaa.BringToFront()
             End If
             If shuju = 11 Then
-                If (System.IO.File.Exists(Application.StartupPath & "\hjsw.dll") = False And System.IO.File.Exists(Application.StartupPath & "\xxjy.dll") = False And System.IO.File.Exists(Application.StartupPath & "\xinx.dll") = False) Then
+                If (System.IO.File.Exists(Application.StartupPath & "\hjsw.dll") = False Or System.IO.File.Exists(Application.StartupPath & "\xxjy.dll") = False Or System.IO.File.Exists(Application.StartupPath & "\xinx.dll") = False) Then
                     xieru(Application.StartupPath & "\figures\xiaz.txt", "hjsw.dll$xxjy.dll$xinx.dll")
-                    Dim dllLoad = System.Reflection.Assembly.LoadFrom("xiazaid.dll")
+                    Dim dllLoad = System.Reflection.Assembly.LoadFrom(Application.StartupPath & "\xiazaid.dll")
                     Dim Tform As Type = dllLoad.GetType("xiazaid.xiazaid", False)
                     Dim Frm As Form = TryCast(Activator.CreateInstance(Tform), Form)
                     Frm.ShowDialog()
@@ -497,9 +498,9 @@ Public Class main
             End If
 
             If shuju = 12 Then
-                If (System.IO.File.Exists(Application.StartupPath & "\hjsw.dll") = False And System.IO.File.Exists(Application.StartupPath & "\xxjy.dll") = False And System.IO.File.Exists(Application.StartupPath & "\xinx.dll") = False) Then
+                If (System.IO.File.Exists(Application.StartupPath & "\hjsw.dll") = False Or System.IO.File.Exists(Application.StartupPath & "\xxjy.dll") = False Or System.IO.File.Exists(Application.StartupPath & "\xinx.dll") = False) Then
                     xieru(Application.StartupPath & "\figures\xiaz.txt", "hjsw.dll$xxjy.dll$xinx.dll")
-                    Dim dllLoad = System.Reflection.Assembly.LoadFrom("xiazaid.dll")
+                    Dim dllLoad = System.Reflection.Assembly.LoadFrom(Application.StartupPath & "\xiazaid.dll")
                     Dim Tform As Type = dllLoad.GetType("xiazaid.xiazaid", False)
                     Dim Frm As Form = TryCast(Activator.CreateInstance(Tform), Form)
                     Frm.ShowDialog()
@@ -526,9 +527,9 @@ Public Class main
             End If
 
             If shuju = 13 Then
-                If (System.IO.File.Exists(Application.StartupPath & "\hjsw.dll") = False And System.IO.File.Exists(Application.StartupPath & "\xxjy.dll") = False And System.IO.File.Exists(Application.StartupPath & "\xinx.dll") = False) Then
+                If (System.IO.File.Exists(Application.StartupPath & "\hjsw.dll") = False Or System.IO.File.Exists(Application.StartupPath & "\xxjy.dll") = False Or System.IO.File.Exists(Application.StartupPath & "\xinx.dll") = False) Then
                     xieru(Application.StartupPath & "\figures\xiaz.txt", "hjsw.dll$xxjy.dll$xinx.dll")
-                    Dim dllLoad = System.Reflection.Assembly.LoadFrom("xiazaid.dll")
+                    Dim dllLoad = System.Reflection.Assembly.LoadFrom(Application.StartupPath & "\xiazaid.dll")
                     Dim Tform As Type = dllLoad.GetType("xiazaid.xiazaid", False)
                     Dim Frm As Form = TryCast(Activator.CreateInstance(Tform), Form)
                     Frm.ShowDialog()
@@ -554,9 +555,9 @@ Public Class main
             End If
 
             If shuju = 14 Then
-                If (System.IO.File.Exists(Application.StartupPath & "\hjsw.dll") = False And System.IO.File.Exists(Application.StartupPath & "\xxjy.dll") = False) Then
+                If (System.IO.File.Exists(Application.StartupPath & "\hjsw.dll") = False Or System.IO.File.Exists(Application.StartupPath & "\xxjy.dll") = False) Then
                     xieru(Application.StartupPath & "\figures\xiaz.txt", "hjsw.dll$xxjy.dll")
-                    Dim dllLoad = System.Reflection.Assembly.LoadFrom("xiazaid.dll")
+                    Dim dllLoad = System.Reflection.Assembly.LoadFrom(Application.StartupPath & "\xiazaid.dll")
                     Dim Tform As Type = dllLoad.GetType("xiazaid.xiazaid", False)
                     Dim Frm As Form = TryCast(Activator.CreateInstance(Tform), Form)
                     Frm.ShowDialog()
@@ -582,9 +583,9 @@ Public Class main
             End If
 
             If shuju = 15 Then
-                If (System.IO.File.Exists(Application.StartupPath & "\hjsw.dll") = False And System.IO.File.Exists(Application.StartupPath & "\xxjy.dll") = False) Then
+                If (System.IO.File.Exists(Application.StartupPath & "\hjsw.dll") = False Or System.IO.File.Exists(Application.StartupPath & "\xxjy.dll") = False) Then
                     xieru(Application.StartupPath & "\figures\xiaz.txt", "hjsw.dll$xxjy.dll")
-                    Dim dllLoad = System.Reflection.Assembly.LoadFrom("xiazaid.dll")
+                    Dim dllLoad = System.Reflection.Assembly.LoadFrom(Application.StartupPath & "\xiazaid.dll")
                     Dim Tform As Type = dllLoad.GetType("xiazaid.xiazaid", False)
                     Dim Frm As Form = TryCast(Activator.CreateInstance(Tform), Form)
                     Frm.ShowDialog()
@@ -608,9 +609,9 @@ Public Class main
                 aaa.BringToFront()
             End If
             If shuju = 16 Then
-                If (System.IO.File.Exists(Application.StartupPath & "\hjsw.dll") = False And System.IO.File.Exists(Application.StartupPath & "\xxjy.dll") = False) Then
+                If (System.IO.File.Exists(Application.StartupPath & "\hjsw.dll") = False Or System.IO.File.Exists(Application.StartupPath & "\xxjy.dll") = False) Then
                     xieru(Application.StartupPath & "\figures\xiaz.txt", "hjsw.dll$xxjy.dll")
-                    Dim dllLoad = System.Reflection.Assembly.LoadFrom("xiazaid.dll")
+                    Dim dllLoad = System.Reflection.Assembly.LoadFrom(Application.StartupPath & "\xiazaid.dll")
                     Dim Tform As Type = dllLoad.GetType("xiazaid.xiazaid", False)
                     Dim Frm As Form = TryCast(Activator.CreateInstance(Tform), Form)
                     Frm.ShowDialog()
@@ -634,9 +635,9 @@ Public Class main
                 aaa.BringToFront()
             End If
             If shuju = 17 Then
-                If (System.IO.File.Exists(Application.StartupPath & "\hjsw.dll") = False And System.IO.File.Exists(Application.StartupPath & "\xxjy.dll") = False) Then
+                If (System.IO.File.Exists(Application.StartupPath & "\hjsw.dll") = False Or System.IO.File.Exists(Application.StartupPath & "\xxjy.dll") = False) Then
                     xieru(Application.StartupPath & "\figures\xiaz.txt", "hjsw.dll$xxjy.dll")
-                    Dim dllLoad = System.Reflection.Assembly.LoadFrom("xiazaid.dll")
+                    Dim dllLoad = System.Reflection.Assembly.LoadFrom(Application.StartupPath & "\xiazaid.dll")
                     Dim Tform As Type = dllLoad.GetType("xiazaid.xiazaid", False)
                     Dim Frm As Form = TryCast(Activator.CreateInstance(Tform), Form)
                     Frm.ShowDialog()
@@ -664,7 +665,7 @@ Public Class main
             ' a missing xiazaid.dll, or a type that GetType could not find (it returns Nothing,
             ' and CreateInstance then throws). It also includes an error while building a level
             ' form. In each case the qidong form is shown instead.
-            Dim dllLoad = System.Reflection.Assembly.LoadFrom("qidong.dll")
+            Dim dllLoad = System.Reflection.Assembly.LoadFrom(Application.StartupPath & "\qidong.dll")
             Dim Tform As Type = dllLoad.GetType("qidong.qidong", False)
             Dim Frm As Form = TryCast(Activator.CreateInstance(Tform), Form)
             Frm.ShowDialog()
@@ -681,12 +682,13 @@ Public Class main
     End Sub
 
     Private Sub Lfud_MouseMove(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Lfud.MouseMove
-        Me.Lfud.Image = Image.FromFile(Application.StartupPath & "/image/fud.png")
+        If Me.Lfud.Image Is Nothing Then Me.Lfud.Image = Image.FromFile(Application.StartupPath & "/image/fud.png")
 
     End Sub
 
     Private Sub Lfud_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles Lfud.MouseLeave
         If Me.fud = False Then
+            If Me.Lfud.Image IsNot Nothing Then Me.Lfud.Image.Dispose()
             Me.Lfud.Image = Nothing
 
         End If
@@ -709,10 +711,11 @@ Public Class main
     End Sub
 
     Private Sub Lxiao_MouseMove(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Lxiao.MouseMove
-        Me.Lxiao.Image = Image.FromFile(Application.StartupPath & "/image/mino.gif")
+        If Me.Lxiao.Image Is Nothing Then Me.Lxiao.Image = Image.FromFile(Application.StartupPath & "/image/mino.gif")
     End Sub
 
     Private Sub Lxiao_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles Lxiao.MouseLeave
+        If Me.Lxiao.Image IsNot Nothing Then Me.Lxiao.Image.Dispose()
         Me.Lxiao.Image = Nothing
 
     End Sub
@@ -722,10 +725,11 @@ Public Class main
     End Sub
 
     Private Sub Lguan_MouseMove(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Lguan.MouseMove
-        Me.Lguan.Image = Image.FromFile(Application.StartupPath & "/image/closeo.gif")
+        If Me.Lguan.Image Is Nothing Then Me.Lguan.Image = Image.FromFile(Application.StartupPath & "/image/closeo.gif")
     End Sub
 
     Private Sub Lguan_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles Lguan.MouseLeave
+        If Me.Lguan.Image IsNot Nothing Then Me.Lguan.Image.Dispose()
         Me.Lguan.Image = Nothing
     End Sub
 
@@ -743,10 +747,11 @@ Public Class main
     End Sub
 
     Private Sub Ldengl_MouseMove(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Ldengl.MouseMove
-        Me.Ldengl.Image = Image.FromFile(Application.StartupPath & "/image/dengl.png")
+        If Me.Ldengl.Image Is Nothing Then Me.Ldengl.Image = Image.FromFile(Application.StartupPath & "/image/dengl.png")
     End Sub
 
     Private Sub Ldengl_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles Ldengl.MouseLeave
+        If Me.Ldengl.Image IsNot Nothing Then Me.Ldengl.Image.Dispose()
         Me.Ldengl.Image = Nothing
     End Sub
 
@@ -761,10 +766,11 @@ Public Class main
     End Sub
 
     Private Sub Lgoum_MouseMove(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Lgoum.MouseMove
-        Me.Lgoum.Image = Image.FromFile(Application.StartupPath & "/image/goum.png")
+        If Me.Lgoum.Image Is Nothing Then Me.Lgoum.Image = Image.FromFile(Application.StartupPath & "/image/goum.png")
     End Sub
 
     Private Sub Lgoum_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles Lgoum.MouseLeave
+        If Me.Lgoum.Image IsNot Nothing Then Me.Lgoum.Image.Dispose()
         Me.Lgoum.Image = Nothing
 
     End Sub
@@ -778,7 +784,7 @@ Public Class main
     End Sub
 
     Private Sub Lgengx_MouseMove(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Lgengx.MouseMove
-        Me.Lgengx.Image = Image.FromFile(Application.StartupPath & "/image/gengx.png")
+        If Me.Lgengx.Image Is Nothing Then Me.Lgengx.Image = Image.FromFile(Application.StartupPath & "/image/gengx.png")
     End Sub
 
     Private Sub Lgengx_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Lgengx.MouseUp
@@ -790,14 +796,16 @@ Public Class main
     End Sub
 
     Private Sub Lgengx_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles Lgengx.MouseLeave
+        If Me.Lgengx.Image IsNot Nothing Then Me.Lgengx.Image.Dispose()
         Me.Lgengx.Image = Nothing
     End Sub
 
     Private Sub Lzhis_MouseMove(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Lzhis.MouseMove
-        Me.Lzhis.Image = Image.FromFile(Application.StartupPath & "/image/zhis.png")
+        If Me.Lzhis.Image Is Nothing Then Me.Lzhis.Image = Image.FromFile(Application.StartupPath & "/image/zhis.png")
     End Sub
 
     Private Sub Lzhis_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles Lzhis.MouseLeave
+        If Me.Lzhis.Image IsNot Nothing Then Me.Lzhis.Image.Dispose()
         Me.Lzhis.Image = Nothing
     End Sub
 
@@ -810,10 +818,11 @@ Public Class main
     End Sub
 
     Private Sub Llunt_MouseMove(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Llunt.MouseMove
-        Me.Llunt.Image = Image.FromFile(Application.StartupPath & "/image/lunt.png")
+        If Me.Llunt.Image Is Nothing Then Me.Llunt.Image = Image.FromFile(Application.StartupPath & "/image/lunt.png")
     End Sub
 
     Private Sub Llunt_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles Llunt.MouseLeave
+        If Me.Llunt.Image IsNot Nothing Then Me.Llunt.Image.Dispose()
         Me.Llunt.Image = Nothing
     End Sub
 
@@ -826,10 +835,11 @@ Public Class main
     End Sub
 
     Private Sub Lshouc_MouseMove(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Lshouc.MouseMove
-        Me.Lshouc.Image = Image.FromFile(Application.StartupPath & "/image/shouc.png")
+        If Me.Lshouc.Image Is Nothing Then Me.Lshouc.Image = Image.FromFile(Application.StartupPath & "/image/shouc.png")
     End Sub
 
     Private Sub Lshouc_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles Lshouc.MouseLeave
+        If Me.Lshouc.Image IsNot Nothing Then Me.Lshouc.Image.Dispose()
         Me.Lshouc.Image = Nothing
     End Sub
 

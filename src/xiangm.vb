@@ -11,94 +11,104 @@ Public Class xiangm
     ''' </summary>
     Dim yan As New yanzh
     Private Sub Label2_MouseMove(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Label2.MouseMove
-        ' MouseMove fires on every pointer move over the tile, so the image file is read again on
-        ' each move, not once on entry. A missing file throws FileNotFoundException from this
+        ' MouseMove fires on every pointer move over the tile; the image file is read only while
+        ' none is shown, so once on entry. A missing file throws FileNotFoundException from this
         ' handler.
-        Label2.Image = Image.FromFile(Application.StartupPath & "/image/yqo.png")
+        If Label2.Image Is Nothing Then Label2.Image = Image.FromFile(Application.StartupPath & "/image/yqo.png")
 
     End Sub
 
     Private Sub Label2_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles Label2.MouseLeave
-        ' Clearing the image lets the transparent label show the form's background picture again,
-        ' which ends the hover highlight.
+        ' Disposing and clearing the image releases its file and lets the transparent label show
+        ' the form's background picture again, which ends the hover highlight.
+        If Label2.Image IsNot Nothing Then Label2.Image.Dispose()
         Label2.Image = Nothing
 
     End Sub
 
     Private Sub Label1_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Label1.MouseMove
-        Label1.Image = Image.FromFile(Application.StartupPath & "/image/fso.png")
+        If Label1.Image Is Nothing Then Label1.Image = Image.FromFile(Application.StartupPath & "/image/fso.png")
 
     End Sub
 
     Private Sub Label1_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles Label1.MouseLeave
+        If Label1.Image IsNot Nothing Then Label1.Image.Dispose()
         Label1.Image = Nothing
 
     End Sub
 
 
     Private Sub Label3_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Label3.MouseMove
-        Label3.Image = Image.FromFile(Application.StartupPath & "/image/tpl.png")
+        If Label3.Image Is Nothing Then Label3.Image = Image.FromFile(Application.StartupPath & "/image/tpl.png")
     End Sub
 
     Private Sub Label3_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles Label3.MouseLeave
+        If Label3.Image IsNot Nothing Then Label3.Image.Dispose()
         Label3.Image = Nothing
     End Sub
 
     Private Sub Label4_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Label4.MouseMove
-        Label4.Image = Image.FromFile(Application.StartupPath & "/image/cyl.png")
+        If Label4.Image Is Nothing Then Label4.Image = Image.FromFile(Application.StartupPath & "/image/cyl.png")
     End Sub
 
     Private Sub Label4_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles Label4.MouseLeave
+        If Label4.Image IsNot Nothing Then Label4.Image.Dispose()
         Label4.Image = Nothing
     End Sub
 
     Private Sub Label5_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Label5.MouseMove
-        Label5.Image = Image.FromFile(Application.StartupPath & "/image/hjo.png")
+        If Label5.Image Is Nothing Then Label5.Image = Image.FromFile(Application.StartupPath & "/image/hjo.png")
     End Sub
 
     Private Sub Label5_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles Label5.MouseLeave
+        If Label5.Image IsNot Nothing Then Label5.Image.Dispose()
         Label5.Image = Nothing
     End Sub
 
     Private Sub Label6_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Label6.MouseMove
-        Label6.Image = Image.FromFile(Application.StartupPath & "/image/ynqo.png")
+        If Label6.Image Is Nothing Then Label6.Image = Image.FromFile(Application.StartupPath & "/image/ynqo.png")
 
     End Sub
 
     Private Sub Label6_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles Label6.MouseLeave
+        If Label6.Image IsNot Nothing Then Label6.Image.Dispose()
         Label6.Image = Nothing
 
     End Sub
 
     Private Sub Label7_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Label7.MouseMove
-        Label7.Image = Image.FromFile(Application.StartupPath & "/image/xxo.png")
+        If Label7.Image Is Nothing Then Label7.Image = Image.FromFile(Application.StartupPath & "/image/xxo.png")
     End Sub
 
     Private Sub Label7_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles Label7.MouseLeave
+        If Label7.Image IsNot Nothing Then Label7.Image.Dispose()
         Label7.Image = Nothing
     End Sub
 
     Private Sub Label8_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Label8.MouseMove
-        Label8.Image = Image.FromFile(Application.StartupPath & "/image/xxs1.png")
+        If Label8.Image Is Nothing Then Label8.Image = Image.FromFile(Application.StartupPath & "/image/xxs1.png")
     End Sub
 
     Private Sub Label8_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles Label8.MouseLeave
+        If Label8.Image IsNot Nothing Then Label8.Image.Dispose()
         Label8.Image = Nothing
     End Sub
 
     Private Sub Label9_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Label9.MouseMove
-        Label9.Image = Image.FromFile(Application.StartupPath & "/image/xxs2.png")
+        If Label9.Image Is Nothing Then Label9.Image = Image.FromFile(Application.StartupPath & "/image/xxs2.png")
     End Sub
 
     Private Sub Label9_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles Label9.MouseLeave
+        If Label9.Image IsNot Nothing Then Label9.Image.Dispose()
         Label9.Image = Nothing
     End Sub
 
     Private Sub Label10_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Label10.MouseMove
-        Label10.Image = Image.FromFile(Application.StartupPath & "/image/xxj.png")
+        If Label10.Image Is Nothing Then Label10.Image = Image.FromFile(Application.StartupPath & "/image/xxj.png")
     End Sub
 
     Private Sub Label10_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles Label10.MouseLeave
+        If Label10.Image IsNot Nothing Then Label10.Image.Dispose()
         Label10.Image = Nothing
     End Sub
     Private Sub Label2_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Label2.MouseDown
@@ -240,7 +250,7 @@ Public Class xiangm
         ' Unlike the other tiles, this one has no level check and no Try. An error while loading
         ' or creating its module is therefore not sent on to the startup module.
         If File.Exists(Application.StartupPath & "\yinqie.dll") Then
-            Dim myAssembly As Reflection.Assembly = Reflection.Assembly.LoadFrom("yinqie.dll")
+            Dim myAssembly As Reflection.Assembly = Reflection.Assembly.LoadFrom(Application.StartupPath & "\yinqie.dll")
             ' The type name repeats the file name as both namespace and class. Every tile follows
             ' this pattern, so a module DLL must expose its form under that name.
             Dim t As Type = myAssembly.GetType("yinqie.yinqie", False)
@@ -248,6 +258,7 @@ Public Class xiangm
             Dim mainForm As System.Windows.Forms.Form = _
                 TryCast(Activator.CreateInstance(t), System.Windows.Forms.Form)
             mainForm.ShowDialog()
+            mainForm.Dispose()
         Else
             MsgBox("未找到训练项目，请按照 我的训练 模式练习，会下载相应训练项目")
             Exit Sub
@@ -269,7 +280,7 @@ Public Class xiangm
                 Exit Sub
             End If
             If File.Exists(Application.StartupPath & "\tupianl.dll") Then
-                Dim myAssembly As Reflection.Assembly = Reflection.Assembly.LoadFrom("tupianl.dll")
+                Dim myAssembly As Reflection.Assembly = Reflection.Assembly.LoadFrom(Application.StartupPath & "\tupianl.dll")
                 ' With False, GetType returns Nothing instead of throwing when the type is absent.
                 ' CreateInstance then throws on Nothing, which also sends control to the Catch.
                 Dim t As Type = myAssembly.GetType("tupianl.tupianl", False)
@@ -280,6 +291,7 @@ Public Class xiangm
                 ' ShowDialog blocks until the module closes, so this menu takes no input while a
                 ' module runs.
                 mainForm.ShowDialog()
+                mainForm.Dispose()
             Else
                 ' A missing file and a level that is too low both just show a message and return.
                 ' Only exceptions reach the startup module.
@@ -290,11 +302,12 @@ Public Class xiangm
             ' Any failure in the Try ends here, from reading the level to creating and showing the
             ' module. The startup module is loaded outside any Try, so if it also fails the
             ' exception leaves this handler.
-            Dim myAssembly As Reflection.Assembly = Reflection.Assembly.LoadFrom("qidong.dll")
+            Dim myAssembly As Reflection.Assembly = Reflection.Assembly.LoadFrom(Application.StartupPath & "\qidong.dll")
             Dim t As Type = myAssembly.GetType("qidong.qidong", False)
             Dim mainForm As System.Windows.Forms.Form = _
                 TryCast(Activator.CreateInstance(t), System.Windows.Forms.Form)
             mainForm.ShowDialog()
+            mainForm.Dispose()
         End Try
     End Sub
 
@@ -307,21 +320,23 @@ Public Class xiangm
                 Exit Sub
             End If
             If File.Exists(Application.StartupPath & "\ciyl.dll") Then
-                Dim myAssembly As Reflection.Assembly = Reflection.Assembly.LoadFrom("ciyl.dll")
+                Dim myAssembly As Reflection.Assembly = Reflection.Assembly.LoadFrom(Application.StartupPath & "\ciyl.dll")
                 Dim t As Type = myAssembly.GetType("ciyl.ciyl", False)
                 Dim mainForm As System.Windows.Forms.Form = _
                     TryCast(Activator.CreateInstance(t), System.Windows.Forms.Form)
                 mainForm.ShowDialog()
+                mainForm.Dispose()
             Else
                 MsgBox("未找到训练项目，请按照 我的训练 模式练习，会下载相应训练项目")
                 Exit Sub
             End If
         Catch ex As Exception
-            Dim myAssembly As Reflection.Assembly = Reflection.Assembly.LoadFrom("qidong.dll")
+            Dim myAssembly As Reflection.Assembly = Reflection.Assembly.LoadFrom(Application.StartupPath & "\qidong.dll")
             Dim t As Type = myAssembly.GetType("qidong.qidong", False)
             Dim mainForm As System.Windows.Forms.Form = _
                 TryCast(Activator.CreateInstance(t), System.Windows.Forms.Form)
             mainForm.ShowDialog()
+            mainForm.Dispose()
         End Try
     End Sub
 
@@ -334,21 +349,23 @@ Public Class xiangm
                 Exit Sub
             End If
             If File.Exists(Application.StartupPath & "\zyfs.dll") Then
-                Dim myAssembly As Reflection.Assembly = Reflection.Assembly.LoadFrom("zyfs.dll")
+                Dim myAssembly As Reflection.Assembly = Reflection.Assembly.LoadFrom(Application.StartupPath & "\zyfs.dll")
                 Dim t As Type = myAssembly.GetType("zyfs.zyfs", False)
                 Dim mainForm As System.Windows.Forms.Form = _
                     TryCast(Activator.CreateInstance(t), System.Windows.Forms.Form)
                 mainForm.ShowDialog()
+                mainForm.Dispose()
             Else
                 MsgBox("未找到训练项目，请按照 我的训练 模式练习，会下载相应训练项目")
                 Exit Sub
             End If
         Catch ex As Exception
-            Dim myAssembly As Reflection.Assembly = Reflection.Assembly.LoadFrom("qidong.dll")
+            Dim myAssembly As Reflection.Assembly = Reflection.Assembly.LoadFrom(Application.StartupPath & "\qidong.dll")
             Dim t As Type = myAssembly.GetType("qidong.qidong", False)
             Dim mainForm As System.Windows.Forms.Form = _
                 TryCast(Activator.CreateInstance(t), System.Windows.Forms.Form)
             mainForm.ShowDialog()
+            mainForm.Dispose()
         End Try
     End Sub
 
@@ -361,21 +378,23 @@ Public Class xiangm
                 Exit Sub
             End If
             If File.Exists(Application.StartupPath & "\hjsw.dll") Then
-                Dim myAssembly As Reflection.Assembly = Reflection.Assembly.LoadFrom("hjsw.dll")
+                Dim myAssembly As Reflection.Assembly = Reflection.Assembly.LoadFrom(Application.StartupPath & "\hjsw.dll")
                 Dim t As Type = myAssembly.GetType("hjsw.hjsw", False)
                 Dim mainForm As System.Windows.Forms.Form = _
                     TryCast(Activator.CreateInstance(t), System.Windows.Forms.Form)
                 mainForm.ShowDialog()
+                mainForm.Dispose()
             Else
                 MsgBox("未找到训练项目，请按照 我的训练 模式练习，会下载相应训练项目")
                 Exit Sub
             End If
         Catch ex As Exception
-            Dim myAssembly As Reflection.Assembly = Reflection.Assembly.LoadFrom("qidong.dll")
+            Dim myAssembly As Reflection.Assembly = Reflection.Assembly.LoadFrom(Application.StartupPath & "\qidong.dll")
             Dim t As Type = myAssembly.GetType("qidong.qidong", False)
             Dim mainForm As System.Windows.Forms.Form = _
                 TryCast(Activator.CreateInstance(t), System.Windows.Forms.Form)
             mainForm.ShowDialog()
+            mainForm.Dispose()
         End Try
     End Sub
 
@@ -387,21 +406,23 @@ Public Class xiangm
                 Exit Sub
             End If
             If File.Exists(Application.StartupPath & "\youqi.dll") Then
-                Dim myAssembly As Reflection.Assembly = Reflection.Assembly.LoadFrom("youqi.dll")
+                Dim myAssembly As Reflection.Assembly = Reflection.Assembly.LoadFrom(Application.StartupPath & "\youqi.dll")
                 Dim t As Type = myAssembly.GetType("youqi.youqi", False)
                 Dim mainForm As System.Windows.Forms.Form = _
                     TryCast(Activator.CreateInstance(t), System.Windows.Forms.Form)
                 mainForm.ShowDialog()
+                mainForm.Dispose()
             Else
                 MsgBox("未找到训练项目，请按照 我的训练 模式练习，会下载相应训练项目")
                 Exit Sub
             End If
         Catch ex As Exception
-            Dim myAssembly As Reflection.Assembly = Reflection.Assembly.LoadFrom("qidong.dll")
+            Dim myAssembly As Reflection.Assembly = Reflection.Assembly.LoadFrom(Application.StartupPath & "\qidong.dll")
             Dim t As Type = myAssembly.GetType("qidong.qidong", False)
             Dim mainForm As System.Windows.Forms.Form = _
                 TryCast(Activator.CreateInstance(t), System.Windows.Forms.Form)
             mainForm.ShowDialog()
+            mainForm.Dispose()
         End Try
     End Sub
 
@@ -413,21 +434,23 @@ Public Class xiangm
                 Exit Sub
             End If
             If File.Exists(Application.StartupPath & "\xinx.dll") Then
-                Dim myAssembly As Reflection.Assembly = Reflection.Assembly.LoadFrom("xinx.dll")
+                Dim myAssembly As Reflection.Assembly = Reflection.Assembly.LoadFrom(Application.StartupPath & "\xinx.dll")
                 Dim t As Type = myAssembly.GetType("xinx.xinx", False)
                 Dim mainForm As System.Windows.Forms.Form = _
                     TryCast(Activator.CreateInstance(t), System.Windows.Forms.Form)
                 mainForm.ShowDialog()
+                mainForm.Dispose()
             Else
                 MsgBox("未找到训练项目，请按照 我的训练 模式练习，会下载相应训练项目")
                 Exit Sub
             End If
         Catch ex As Exception
-            Dim myAssembly As Reflection.Assembly = Reflection.Assembly.LoadFrom("qidong.dll")
+            Dim myAssembly As Reflection.Assembly = Reflection.Assembly.LoadFrom(Application.StartupPath & "\qidong.dll")
             Dim t As Type = myAssembly.GetType("qidong.qidong", False)
             Dim mainForm As System.Windows.Forms.Form = _
                 TryCast(Activator.CreateInstance(t), System.Windows.Forms.Form)
             mainForm.ShowDialog()
+            mainForm.Dispose()
         End Try
     End Sub
 
@@ -441,21 +464,23 @@ Public Class xiangm
                 Exit Sub
             End If
             If File.Exists(Application.StartupPath & "\xxswd.dll") Then
-                Dim myAssembly As Reflection.Assembly = Reflection.Assembly.LoadFrom("xxswd.dll")
+                Dim myAssembly As Reflection.Assembly = Reflection.Assembly.LoadFrom(Application.StartupPath & "\xxswd.dll")
                 Dim t As Type = myAssembly.GetType("xxswd.xxswd", False)
                 Dim mainForm As System.Windows.Forms.Form = _
                     TryCast(Activator.CreateInstance(t), System.Windows.Forms.Form)
                 mainForm.ShowDialog()
+                mainForm.Dispose()
             Else
                 MsgBox("未找到训练项目，请按照 我的训练 模式练习，会下载相应训练项目")
                 Exit Sub
             End If
         Catch ex As Exception
-            Dim myAssembly As Reflection.Assembly = Reflection.Assembly.LoadFrom("qidong.dll")
+            Dim myAssembly As Reflection.Assembly = Reflection.Assembly.LoadFrom(Application.StartupPath & "\qidong.dll")
             Dim t As Type = myAssembly.GetType("qidong.qidong", False)
             Dim mainForm As System.Windows.Forms.Form = _
                 TryCast(Activator.CreateInstance(t), System.Windows.Forms.Form)
             mainForm.ShowDialog()
+            mainForm.Dispose()
         End Try
     End Sub
 
@@ -468,21 +493,23 @@ Public Class xiangm
                 Exit Sub
             End If
             If File.Exists(Application.StartupPath & "\xxswz.dll") Then
-                Dim myAssembly As Reflection.Assembly = Reflection.Assembly.LoadFrom("xxswz.dll")
+                Dim myAssembly As Reflection.Assembly = Reflection.Assembly.LoadFrom(Application.StartupPath & "\xxswz.dll")
                 Dim t As Type = myAssembly.GetType("xxswz.xxswz", False)
                 Dim mainForm As System.Windows.Forms.Form = _
                     TryCast(Activator.CreateInstance(t), System.Windows.Forms.Form)
                 mainForm.ShowDialog()
+                mainForm.Dispose()
             Else
                 MsgBox("未找到训练项目，请按照 我的训练 模式练习，会下载相应训练项目")
                 Exit Sub
             End If
         Catch ex As Exception
-            Dim myAssembly As Reflection.Assembly = Reflection.Assembly.LoadFrom("qidong.dll")
+            Dim myAssembly As Reflection.Assembly = Reflection.Assembly.LoadFrom(Application.StartupPath & "\qidong.dll")
             Dim t As Type = myAssembly.GetType("qidong.qidong", False)
             Dim mainForm As System.Windows.Forms.Form = _
                 TryCast(Activator.CreateInstance(t), System.Windows.Forms.Form)
             mainForm.ShowDialog()
+            mainForm.Dispose()
         End Try
     End Sub
 
@@ -495,21 +522,23 @@ Public Class xiangm
                 Exit Sub
             End If
             If File.Exists(Application.StartupPath & "\xxjy.dll") Then
-                Dim myAssembly As Reflection.Assembly = Reflection.Assembly.LoadFrom("xxjy.dll")
+                Dim myAssembly As Reflection.Assembly = Reflection.Assembly.LoadFrom(Application.StartupPath & "\xxjy.dll")
                 Dim t As Type = myAssembly.GetType("xxjy.xxjy", False)
                 Dim mainForm As System.Windows.Forms.Form = _
                     TryCast(Activator.CreateInstance(t), System.Windows.Forms.Form)
                 mainForm.ShowDialog()
+                mainForm.Dispose()
             Else
                 MsgBox("未找到训练项目，请按照 我的训练 模式练习，会下载相应训练项目")
                 Exit Sub
             End If
         Catch ex As Exception
-            Dim myAssembly As Reflection.Assembly = Reflection.Assembly.LoadFrom("qidong.dll")
+            Dim myAssembly As Reflection.Assembly = Reflection.Assembly.LoadFrom(Application.StartupPath & "\qidong.dll")
             Dim t As Type = myAssembly.GetType("qidong.qidong", False)
             Dim mainForm As System.Windows.Forms.Form = _
                 TryCast(Activator.CreateInstance(t), System.Windows.Forms.Form)
             mainForm.ShowDialog()
+            mainForm.Dispose()
         End Try
     End Sub
 End Class

@@ -67,8 +67,11 @@ Public Module Bangzhu
                                    Next
                                End Sub
         jishi.Start()
-        dongzuo()
-        jishi.Dispose()
+        Try
+            dongzuo()
+        Finally
+            jishi.Dispose()
+        End Try
         Return jilu
     End Function
 

@@ -10,21 +10,30 @@ Public Class Xunlian
     <InlineData("Label5", "hjsw", "3", False, Meiyou)>
     <InlineData("Label5", "hjsw", Nothing, True, "qidong.qidong")>
     <InlineData("Label2", "yinqie", Nothing, False, Meiyou)>
+    <InlineData("Label2", "yinqie", Nothing, True, "yinqie.yinqie")>
     Sub Tile_LevelGateThenModule(ByVal tile As String, ByVal mokuaiming As String, ByVal jibie As String, ByVal you As Boolean, ByVal chuangkou As String)
         Xie("yanzhengxinxnlg", jibie)
         Mokuai(mokuaiming, you)
         Dim zhu As New main.main
         Dian(zhu, "Lxiangm")
         Dim tiles As Control = Kongjian(zhu, "aaa")
-        Assert.Equal({chuangkou}, Guanbi(Sub() Dian(tiles, tile)))
+        ' Started from another folder, as through a shortcut: modules still load from the program's.
+        Environment.CurrentDirectory = Path.GetTempPath()
+        Try
+            Assert.Equal({chuangkou}, Guanbi(Sub() Dian(tiles, tile)))
+        Finally
+            Environment.CurrentDirectory = Mulu
+        End Try
     End Sub
 
-    <Fact>
-    Sub MyTraining_DownloadsTheLevelsModules_ThenItsPageOpensThem()
+    <Theory>
+    <InlineData(False)>
+    <InlineData(True)>
+    Sub MyTraining_DownloadsTheLevelsModules_ThenItsPageOpensThem(ByVal youHjsw As Boolean)
         Xie("fuwuqi", Dizhi)
         Xie("xiaz", Nothing)
         For Each ming As String In {"hjsw", "youqi", "xinx"}
-            Mokuai(ming, False)
+            Mokuai(ming, youHjsw And ming = "hjsw")
         Next
         Xie("yanzhengxinxnlg", "3")
         Dim zhu As New main.main

@@ -51,7 +51,10 @@ Public Class Zhuchuangkou
         Dim shubiao As New MouseEventArgs(MouseButtons.Left, 1, 1, 1, 0)
         For Each biaoqian As Label In xuanxiang.Concat(anniu)
             Yinfa(biaoqian, "OnMouseMove", shubiao)
-            Assert.NotNull(biaoqian.Image)
+            Dim tu As Image = biaoqian.Image
+            Assert.NotNull(tu)
+            Yinfa(biaoqian, "OnMouseMove", shubiao)
+            Assert.Same(tu, biaoqian.Image)
         Next
         For Each biaoqian As Label In anniu
             Dim top As Integer = biaoqian.Top
