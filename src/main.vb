@@ -57,21 +57,18 @@ Public Class main
     End Sub
 
     Sub xieru(ByVal str As String, ByVal nr As String)
-        Dim path As String = str
         ' Overwrites the whole file, creating it if absent, encoded as GB2312.
-        Dim sr As New System.IO.StreamWriter(path, False, System.Text.Encoding.GetEncoding("GB2312"))
+        Dim sr As New System.IO.StreamWriter(str, False, System.Text.Encoding.GetEncoding("GB2312"))
         sr.Write(nr)
         sr.Close()
 
     End Sub
     '获取文件内容
     Function huoqu(ByVal str As String) As String
-        Dim path As String = str
-
         ' Reads the whole file with the system ANSI code page; a byte-order mark, if present,
         ' takes precedence. Text written by xieru reads back unchanged only where that code page
         ' is GB2312-compatible. A missing file throws to the caller.
-        Dim sr As New System.IO.StreamReader(path, System.Text.Encoding.Default)
+        Dim sr As New System.IO.StreamReader(str, System.Text.Encoding.Default)
         Dim nr As String
         nr = sr.ReadToEnd()
         sr.Close()
@@ -890,13 +887,10 @@ Public Class main
         ' discarded. Any exception gives False, including an HTTP error status, which WebRequest
         ' reports as a WebException.
         Try
-            Dim jiluw As String
-            Dim wangzhi As String
-            wangzhi = str
-            Dim httprequest As System.Net.WebRequest = System.Net.WebRequest.Create(Trim(wangzhi))
+            Dim httprequest As System.Net.WebRequest = System.Net.WebRequest.Create(Trim(str))
             Dim httpresponse As System.Net.WebResponse = httprequest.GetResponse()
             Dim sr As New System.IO.StreamReader(httpresponse.GetResponseStream, System.Text.Encoding.Default)
-            jiluw = sr.ReadToEnd()
+            sr.ReadToEnd()
             sr.Close()
             Return True
         Catch ex As Exception
@@ -909,9 +903,7 @@ Public Class main
         ' body, and the caller cannot tell which.
         Try
             Dim jiluw As String
-            Dim wangzhi As String
-            wangzhi = str
-            Dim httprequest As System.Net.WebRequest = System.Net.WebRequest.Create(Trim(wangzhi))
+            Dim httprequest As System.Net.WebRequest = System.Net.WebRequest.Create(Trim(str))
             Dim httpresponse As System.Net.WebResponse = httprequest.GetResponse()
             Dim sr As New System.IO.StreamReader(httpresponse.GetResponseStream, System.Text.Encoding.Default)
             jiluw = sr.ReadToEnd()

@@ -241,8 +241,7 @@ Public Class xiangm
     ''' must use the same encoding.
     ''' </summary>
     Sub xieru(ByVal str As String, ByVal nr As String)
-        Dim wst As [StreamWriter]
-        wst = New StreamWriter(str, False, System.Text.Encoding.GetEncoding("GB2312"))
+        Dim wst As New StreamWriter(str, False, System.Text.Encoding.GetEncoding("GB2312"))
         wst.Write(nr)
         wst.Close()
     End Sub
