@@ -1,5 +1,3 @@
-Imports System.Drawing
-
 ''' <summary>The main window: start, intro, tabs, hover and press, minimise and close, pages and programs it opens.</summary>
 <Collection("chengxu")>
 Public Class Zhuchuangkou
